@@ -40,6 +40,14 @@ Public Class MainFormTests
                 Select String.Join(",", row.日付.ToString("yyyy-MM-dd"), row.分類, row.品名, row.金額, row.備考)).ToArray()
     End Function
 
+    Private Function FormWithSecondOfTwoSelected() As MainForm
+        Dim form = StartedForm()
+        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/1/2026#, "食費", "パン", 300, "朝")
+        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/2/2026#, "給料", "十二月分", 200000, "")
+        form.MoneyDataGridView.CurrentCell = form.MoneyDataGridView.Rows(1).Cells(0)
+        Return form
+    End Function
+
     <Fact>
     Public Sub StartReadsCategoriesAndBindsGridToBook()
         Dim form = StartedForm()
@@ -70,10 +78,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub ChangeFillsEntryFromSelectedRowAndWritesItBack()
-        Dim form = StartedForm()
-        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/1/2026#, "食費", "パン", 300, "朝")
-        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/2/2026#, "給料", "十二月分", 200000, "")
-        form.MoneyDataGridView.CurrentCell = form.MoneyDataGridView.Rows(1).Cells(0)
+        Dim form = FormWithSecondOfTwoSelected()
         Dim shown As Object() = Nothing
         Answer = Sub(entry)
                      shown = {entry.DatePicker.Value, entry.CategoryComboBox.SelectedValue, entry.ItemTextBox.Text, entry.AmountUpDown.Value, entry.NoteTextBox.Text}
@@ -89,12 +94,9 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub DeleteRemovesSelectedRow()
-        Dim form = StartedForm()
-        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/1/2026#, "食費", "パン", 300, "")
-        form.MoneyDataSet1.MoneyDataTable.AddMoneyDataTableRow(#12/2/2026#, "給料", "十二月分", 200000, "")
-        form.MoneyDataGridView.CurrentCell = form.MoneyDataGridView.Rows(1).Cells(0)
+        Dim form = FormWithSecondOfTwoSelected()
         form.DeleteButton.PerformClick()
-        Assert.Equal({"2026-12-01,食費,パン,300,"}, Book(form))
+        Assert.Equal({"2026-12-01,食費,パン,300,朝"}, Book(form))
         Assert.Equal(1, form.MoneyDataGridView.Rows.Count)
     End Sub
 
