@@ -9,7 +9,7 @@ Public Class EntryForm
     '入力欄の値 (MoneyDataTable の列の順: 日付, 分類, 品名, 金額, 備考)
     Public Property Values As Object()
         Get
-            Return New Object() {DatePicker.Value.Date, CategoryComboBox.SelectedValue, ItemTextBox.Text, CInt(AmountUpDown.Value), NoteTextBox.Text}
+            Return New Object() {DatePicker.Value.Date, CategoryComboBox.SelectedValue, ItemTextBox.Text, CInt(Math.Round(AmountUpDown.Value, MidpointRounding.AwayFromZero)), NoteTextBox.Text}
         End Get
         Set(value As Object())
             DatePicker.Value = value(0)

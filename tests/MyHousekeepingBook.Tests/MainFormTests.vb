@@ -74,6 +74,17 @@ Public Class MainFormTests
         form.AddButton.PerformClick()
         Assert.Equal({Today.ToString("yyyy-MM-dd") & ",給料,お給料,9999999,"}, Book(form))
         Assert.Equal(1, form.MoneyDataGridView.Rows.Count)
+
+        '入力画面が 13 と見せる 12.5 は 13 で記帳する
+        Dim shown As String = Nothing
+        Answer = Sub(entry)
+                     entry.AmountUpDown.Value = 12.5D
+                     shown = entry.AmountUpDown.Text
+                     entry.OKButton.PerformClick()
+                 End Sub
+        form.AddButton.PerformClick()
+        Assert.Equal("13", shown)
+        Assert.Equal(13, form.MoneyDataSet1.MoneyDataTable(1).金額)
     End Sub
 
     <Fact>
